@@ -208,8 +208,10 @@ Public Class Main
                 File.Copy(Application.StartupPath & "\connect.dcc", Pfad & "connect.dcc")
             Catch ex As DirectoryNotFoundException
                 MsgBox("Das Verzeichniss " & Pfad & " existiert nicht.")
+                Exit Sub
             Catch ex As Security.SecurityException
                 MsgBox("Es bestehn nicht die benötigten Rechte.")
+                Exit Sub
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Exit Sub
@@ -220,8 +222,10 @@ Public Class Main
                 File.Copy(Application.StartupPath & "\connect.dcc", Pfad & "connect.dcc")
             Catch ex As DirectoryNotFoundException
                 MsgBox("Das Verzeichniss " & Pfad & " existiert nicht.")
+                Exit Sub
             Catch ex As Security.SecurityException
                 MsgBox("Es bestehn nicht die benötigten Rechte.")
+                Exit Sub
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Exit Sub
