@@ -1,7 +1,6 @@
 ' Stand-in for the David server's DvApi32 API, which can't be had here. It holds only what
 ' BrivaNia calls: Logon answers with the folder named by the environment variable DAVID_ROOT
 ' as the David root, and fails, as a failed logon does, where DAVID_ROOT is unset or empty.
-Imports System.Runtime.InteropServices
 
 Public Enum DvLoginOptions
     Standard = 1
@@ -12,7 +11,7 @@ Public Interface DavidAPI
     Function Logon() As Account
 End Interface
 
-<ProgId("DVOBJAPILib.DvISEAPI")>
+<Runtime.InteropServices.ProgId("DVOBJAPILib.DvISEAPI")>
 Public Class DvISEAPI
     Implements DavidAPI
 
