@@ -202,10 +202,10 @@ Public Class Main
                 i = i + 1
             End While
             Try
-                ' The move must come first, because File.Copy without overwrite fails when the
-                ' target already exists.
-                File.Move(Pfad & "connect.dcc", Pfad & "connect" & i & ".dcc")
-                File.Copy(Application.StartupPath & "\connect.dcc", Pfad & "connect.dcc")
+                ' The old script is kept as a copy first and only then overwritten, so a failed copy
+                ' leaves it in place.
+                File.Copy(Pfad & "connect.dcc", Pfad & "connect" & i & ".dcc")
+                File.Copy(Application.StartupPath & "\connect.dcc", Pfad & "connect.dcc", True)
             Catch ex As DirectoryNotFoundException
                 MsgBox("Das Verzeichniss " & Pfad & " existiert nicht.")
                 Exit Sub
