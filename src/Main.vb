@@ -3,7 +3,7 @@ Imports System.IO
 Public Class Main
     Dim Pfad As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             DavidPfad_ermitteln()
         Catch ex As Exception
