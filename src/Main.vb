@@ -188,8 +188,6 @@ Public Class Main
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        Dim about As New AboutBox1
-
         AboutBox1.ShowDialog()
     End Sub
 
