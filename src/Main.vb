@@ -122,7 +122,7 @@ Public Class Main
         Dim App As DvApi32.Account
 
 
-        DAI = DirectCast(CreateObject("DVOBJAPILib.DvISEAPI", ""), DvApi32.DavidAPI)
+        DAI = CreateObject("DVOBJAPILib.DvISEAPI", "")
         With DAI
             .LoginOptions = CType(1, DvApi32.DvLoginOptions)
             App = .Logon()
