@@ -119,17 +119,17 @@ Public Class Main
 
     Sub DavidPfad_ermitteln()
         Dim DAI As DvApi32.DavidAPI
-        Dim App As DvApi32.Account
+        Dim Account As DvApi32.Account
 
 
         DAI = CreateObject("DVOBJAPILib.DvISEAPI", "")
         With DAI
             .LoginOptions = CType(1, DvApi32.DvLoginOptions)
-            App = .Logon()
+            Account = .Logon()
         End With
         ' Pfad must end with a backslash because file names are appended to it directly.
-        Pfad = App.DavidRoot.ToString & "\Tld\COMMON\"
-        App.Logoff()
+        Pfad = Account.DavidRoot.ToString & "\Tld\COMMON\"
+        Account.Logoff()
     End Sub
 
     Private Sub btn_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Save.Click
